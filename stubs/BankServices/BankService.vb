@@ -43,15 +43,17 @@ Public Class BankService
 
     Public Function CustomerEnquir(ByVal LS_RRN As String, ByVal ACCOUNT_NO As Long) As BririTec.AccountEnquiryWebService.MyObject Implements BririTec.AccountEnquiryWebService.IService1.CustomerEnquir
         Dim objReply As New BririTec.AccountEnquiryWebService.MyObject With {.account = CStr(ACCOUNT_NO), .DateTime = Now.ToString("yyyy-MM-dd HH:mm:ss")}
-        Dim xAccount As XElement = FindAccount(CStr(ACCOUNT_NO))
-        If xAccount Is Nothing Then
-            objReply.error = "Account " & ACCOUNT_NO & " not found"
-            objReply.Status = "FAILED"
-            Return objReply
-        End If
-        For Each xField As XAttribute In xAccount.Element("Customer").Attributes()
-            CallByName(objReply, xField.Name.LocalName, CallType.Let, xField.Value)
-        Next
+        SyncLock xAccounts
+            Dim xAccount As XElement = FindAccount(CStr(ACCOUNT_NO))
+            If xAccount Is Nothing Then
+                objReply.error = "Account " & ACCOUNT_NO & " not found"
+                objReply.Status = "FAILED"
+                Return objReply
+            End If
+            For Each xField As XAttribute In xAccount.Element("Customer").Attributes()
+                CallByName(objReply, xField.Name.LocalName, CallType.Let, xField.Value)
+            Next
+        End SyncLock
         objReply.error = ""
         objReply.Status = "SUCCESS"
         Return objReply
