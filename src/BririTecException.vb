@@ -16,6 +16,6 @@ Public Class BririTecException
     End Sub
 
     Protected Sub New(ByVal info As SerializationInfo, ByVal context As StreamingContext)
-
+        MyBase.New(info, context)
     End Sub
 End Class

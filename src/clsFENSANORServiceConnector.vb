@@ -60,6 +60,7 @@ Public Class clsFENSANORServiceConnector
             ' exception, and no partial XML is returned.
             Throw ex
         Finally
+            CloseClient(objAccountBalanceRequest)
         End Try
 
     End Function
@@ -85,17 +86,17 @@ Public Class clsFENSANORServiceConnector
         Try
             ' Tags must be spelled exactly as read here, including TrancationType and
             ' CommisionAmt, because lookup is literal and case-sensitive. The two amounts go
-            ' through CInt, so non-numeric text throws InvalidCastException, text beyond the Int32
-            ' range throws OverflowException, and text with a fractional part is rounded to a
-            ' whole number before sending.
+            ' through WholeAmount, so non-numeric text throws InvalidCastException, text beyond the
+            ' Int32 range throws OverflowException, and text with a fractional part throws
+            ' BririTecException, as the service takes whole amounts only.
             Dim sStatus As String = objAccountBlnceTransferRequest.Posting_TXN(xmlRequestDoc.GetElementsByTagName("ReferenceNumber")(0).InnerText, _
                                                                                xmlRequestDoc.GetElementsByTagName("TrancationType")(0).InnerText, _
                                                                                xmlRequestDoc.GetElementsByTagName("DebitAccNo")(0).InnerText, _
                                                                                xmlRequestDoc.GetElementsByTagName("CreditAccNo")(0).InnerText, _
                                                                                xmlRequestDoc.GetElementsByTagName("Currency")(0).InnerText, _
                                                                                xmlRequestDoc.GetElementsByTagName("Narration")(0).InnerText, _
-                                                                               CInt(xmlRequestDoc.GetElementsByTagName("TransactionAmt")(0).InnerText), _
-                                                                               CInt(xmlRequestDoc.GetElementsByTagName("CommisionAmt")(0).InnerText), _
+                                                                               WholeAmount(xmlRequestDoc.GetElementsByTagName("TransactionAmt")(0).InnerText), _
+                                                                               WholeAmount(xmlRequestDoc.GetElementsByTagName("CommisionAmt")(0).InnerText), _
                                                                                xmlRequestDoc.GetElementsByTagName("ReconReference")(0).InnerText)
 
             ' The service's status string is handed back unchanged, not wrapped in XML as the two
@@ -105,7 +106,7 @@ Public Class clsFENSANORServiceConnector
             'Throw exception back tp caller
             Throw ex
         Finally
-
+            CloseClient(objAccountBlnceTransferRequest)
         End Try
 
     End Function
@@ -203,10 +204,27 @@ Public Class clsFENSANORServiceConnector
             clsWriteErrorLog.WriteLogFilethrd("Error - getAccountEnquiry : ", ex.ToString, CStr(Err.Number), ex.Message & " Source : " & ex.Source, "", "", "")
             Throw ex
         Finally
-
+            CloseClient(objAccountEnquiryRequest)
         End Try
 
     End Function
+
+    ''' <summary>
+    ''' Converts a transfer amount to the service's whole number, refusing one with a fractional
+    ''' part rather than rounding it, so that no other sum is posted than requested.
+    ''' </summary>
+    Private Function WholeAmount(ByVal strAmount As String) As Integer
+        Dim decAmount As Decimal = CDec(strAmount)
+        If decAmount <> Decimal.Truncate(decAmount) Then Throw New BririTecException("Amount " & strAmount & " has a fractional part; the transfer service posts whole amounts only")
+        Return CInt(decAmount)
+    End Function
+
+    ''' <summary>
+    ''' Closes a service client once its call is done, or aborts it where a failure has faulted it.
+    ''' </summary>
+    Private Sub CloseClient(ByVal objClient As ServiceModel.ICommunicationObject)
+        If objClient.State = ServiceModel.CommunicationState.Faulted Then objClient.Abort() Else objClient.Close()
+    End Sub
 
     ''' <summary>
     ''' Creates an element named strNode with one text child holding strNodeText and appends it as

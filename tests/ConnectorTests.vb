@@ -87,6 +87,7 @@ Public Class ConnectorTests
         Dim decDebit As Decimal = Balance("100200300")
         Dim decCredit As Decimal = Balance("100200302")
 
+        Assert.Throws(Of BririTecException)(Function() objConnector.getAccountBalanceTransfer(Transfer("100200300", "100200302", "1000.5", "RC0")))
         Assert.Equal("SUCCESS: T1 posted", objConnector.getAccountBalanceTransfer(Transfer("100200300", "100200302", "1000", "RC1")))
 
         Assert.Equal(decDebit - 1010, Balance("100200300"))
